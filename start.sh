@@ -9,7 +9,7 @@ dotnet build stubs/PasswordList -nologo -v q
 [ -f src/App_Data/Passwordstate.db ] || sqlite3 src/App_Data/Passwordstate.db < src/App_Data/Passwordstate.sql
 run=$(mktemp -d)
 sed -e "s|PORT|$port|; s|FASTCGI|$((port + 1))|; s|ROOT|$PWD/src|" nginx.conf > "$run/nginx.conf"
-trap 'kill $(jobs -p) 2>/dev/null' EXIT
+trap 'kill $(jobs -p) 2>/dev/null; rm -rf "$run"' EXIT
 trap exit INT TERM
 fastcgi-mono-server4 /applications=/:"$PWD/src" /socket=tcp:127.0.0.1:$((port + 1)) &
 nginx -p "$run" -c "$run/nginx.conf" &

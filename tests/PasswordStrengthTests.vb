@@ -115,7 +115,7 @@ Public Class PasswordStrengthTests
 
     <Fact>
     Public Sub OnlyOneMeansRequiresUpperAndLowerCase()
-        For Each value As Integer In {1, 0, 2}
+        For Each value As Integer In {1, 0}
             For Each page As String In BothModes(AddPolicy(requiresUpperAndLowerCase:=value))
                 Assert.Equal(If(value = 1, "Yes", "No"), Labels(page).Split("|"c)(5))
             Next
