@@ -78,13 +78,10 @@ Partial Class help_passwordstrength
     End Sub
 
     Public Sub DisplayForPreviewing()
-        Dim tempUserID As String = ""
-        Dim dt As New DataTable
-
-        dt = PasswordStrengthPolicy.QueryPasswordStrengthPolicy(New String() {Request.QueryString("PasswordStrengthPolicyID")})
+        Dim dt As DataTable = PasswordStrengthPolicy.QueryPasswordStrengthPolicy(New String() {Request.QueryString("PasswordStrengthPolicyID")})
 
         If dt.Rows.Count = 0 Then
-            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & MethodBase.GetCurrentMethod().Name.ToString()
+            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & MethodBase.GetCurrentMethod().Name
             ' Passing False lets the request finish instead of aborting, so dt.Dispose below still
             ' runs.
             Response.Redirect("/error/recordnotfound.aspx", False)
